@@ -175,6 +175,7 @@ Partial Public Class AddinModule
                         Exit While
                     End Try
             End Select
+            ips = ips.Next
             index = index + 1
         End While
         WordApp.StatusBar = "Ready"
@@ -381,7 +382,7 @@ Partial Public Class AddinModule
         Dim objXml As Object = CreateObject("Microsoft.XMLDOM")
         objXml.Async = False
 
-        http.Open("GET", url, False)
+        http.Open("GET", Routed(url), False)
 
         http.Send()
 

@@ -116,7 +116,7 @@ Partial Public Class AddinModule
                     DateTime.Now.ToLocalTime
 
                 Dim req As New System.Net.WebClient
-                Dim reader As New System.IO.StreamReader(req.OpenRead(returnstring))
+                Dim reader As New System.IO.StreamReader(req.OpenRead(Routed(returnstring)))
 
 
                 Dim returnstringlist = reader.ReadToEnd()

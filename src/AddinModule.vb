@@ -7,7 +7,7 @@ Partial Public Class AddinModule
     ''' Base address only, with no query string. Key, text and language parameters have to be
     ''' appended by the caller. A trailing slash added here would change the request path.
     ''' </summary>
-    Private Const GOOGLE_TRANSLATE_URL As String = "https://www.googleapis.com/language/translate/v2"
+    Friend Const GOOGLE_TRANSLATE_URL As String = "https://www.googleapis.com/language/translate/v2"
     ''' <summary>
     ''' The value is {"translatedText":" with the opening quote of the JSON string value included.
     ''' The first character after a match is therefore the first character of the translated text.
@@ -15,25 +15,25 @@ Partial Public Class AddinModule
     ''' of an object. Reordered or spaced-out JSON will not match. The misspelling in the name is
     ''' part of the identifier, and every reference must use it as written.
     ''' </summary>
-    Private Const MARK_TRANLATED_TEXT As String = "{""translatedText"":"""
+    Friend Const MARK_TRANLATED_TEXT As String = "{""translatedText"":"""
     ''' <summary>
     ''' Unlike MARK_TRANLATED_TEXT, this marker ends at the colon with no opening quote. Text after
     ''' a match starts at the raw JSON value, whatever its type. Any space the response puts after
     ''' the colon makes the match fail.
     ''' </summary>
-    Private Const MARK_RESPONSE_DETAILS As String = """responseDetails"":"
+    Friend Const MARK_RESPONSE_DETAILS As String = """responseDetails"":"
     ''' <summary>
     ''' Same form as MARK_RESPONSE_DETAILS: the key in quotes followed by a colon with no space. The
     ''' value that follows is not assumed to be a quoted string.
     ''' </summary>
-    Private Const MARK_RESPONSE_STATUS As String = """responseStatus"":"
+    Friend Const MARK_RESPONSE_STATUS As String = """responseStatus"":"
     ''' <summary>
     ''' Each character here is one character to match. The doubled quote near the end is a single
     ''' double quote in the value, so the set holds 26 characters. Space and letters are not in it.
     ''' The backslash is literal, not an escape. Adding or removing a character changes which text
     ''' counts as invalid for a URL wherever this set is checked.
     ''' </summary>
-    Private Const INVALID_URL_CHARS As String = "<>%=&!@#$^()+{[}]|\;:'"",/?"
+    Friend Const INVALID_URL_CHARS As String = "<>%=&!@#$^()+{[}]|\;:'"",/?"
     Private Const MARK_SUBSTITUTE As String = "\u0026"
     ''' <summary>
     ''' Designer container for components that need disposal. Components added to it are disposed

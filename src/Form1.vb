@@ -150,7 +150,7 @@ Public Class Form1
         Dim myqy As String
         myqy = "https://www.googleapis.com/language/translate/v2?key=" & mykey & "&target=fr&q=hello"
         Dim s As String
-        s = XLLModule1.XLLContainer.callWebService(myqy, True)
+        s = AddinModule.callWebService(myqy)
         Dim re = New Regex("translatedText?.+")
         Dim mycol = re.Match(s)
         ' Only the text between the first and second colon is kept. If nothing matched there is no
