@@ -16,6 +16,7 @@ Public Class RulesTests
 
     <Fact>
     Public Sub SettingsAreOkOnlyWithAnEngineAndItsKey()
+        Configure("Google")
         Dim addin = Load(NewExcel("hello"), ADXOfficeHostApp.ohaExcel)
         Dim results As New List(Of Boolean)
         For Each setting In {({"", "key"}), ({"Google", ""}), ({"Bing", ""}), ({"Google", "key"}), ({"MyMemory", ""})}
