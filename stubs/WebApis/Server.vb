@@ -45,7 +45,9 @@ Public Module Server
 
     Private Sub Answer(ByVal client As Sockets.TcpClient)
         Using stream = client.GetStream(), reader As New IO.StreamReader(stream, System.Text.Encoding.UTF8)
-            Dim requestLine = reader.ReadLine().Split(" "c)
+            Dim firstLine = reader.ReadLine()
+            If firstLine Is Nothing Then Return
+            Dim requestLine = firstLine.Split(" "c)
             Dim headers As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
             Dim header = reader.ReadLine()
             While header <> ""
