@@ -128,8 +128,15 @@ Public Class HostWindow
                 cell.Value = sheet.Range(Address(cell)).Text
             Next
         Next
+        grid.ClearSelection()
+        Dim selection = TryCast(excelApp.Selection, Excel.Range)
+        If selection IsNot Nothing AndAlso selection.Parent Is sheet Then
+            For Each cell As Excel.Range In selection
+                Dim at = Excel.Worksheet.ParseCell(cell.Address().Replace("$", ""))
+                If at.Item1 <= grid.RowCount AndAlso at.Item2 <= grid.ColumnCount Then grid(at.Item2 - 1, at.Item1 - 1).Selected = True
+            Next
+        End If
         AddHandler grid.SelectionChanged, AddressOf SelectCells
-        SelectCells(grid, EventArgs.Empty)
         tabs.Controls.Clear()
         For Each other As Excel.Worksheet In excelApp.ActiveWorkbook.Sheets
             If Not other.Visible Then Continue For
