@@ -115,8 +115,7 @@ Public Class HostWindow
         End If
         Dim sheet As Excel.Worksheet = excelApp.ActiveSheet
         RemoveHandler grid.SelectionChanged, AddressOf SelectCells
-        Dim used = sheet.UsedRange.Address().Replace("$", "").Split(":"c).Last()
-        Dim corner = Excel.Worksheet.ParseCell(used)
+        Dim corner = LastUsedCell(sheet)
         grid.Columns.Clear()
         For c = 1 To corner.Item2 + 2
             grid.Columns.Add(Excel.Worksheet.ColumnName(c), Excel.Worksheet.ColumnName(c))
@@ -149,6 +148,11 @@ Public Class HostWindow
         Next
         status.Text = excelApp.StatusBar
     End Sub
+
+    ''' <summary>Row and column of the bottom right cell of the sheet's used range.</summary>
+    Private Shared Function LastUsedCell(ByVal sheet As Excel.Worksheet) As Tuple(Of Integer, Integer)
+        Return Excel.Worksheet.ParseCell(sheet.UsedRange.Address().Replace("$", "").Split(":"c).Last())
+    End Function
 
     Private Function Address(ByVal cell As DataGridViewCell) As String
         Return Excel.Worksheet.ColumnName(cell.ColumnIndex + 1) & (cell.RowIndex + 1)
@@ -221,7 +225,7 @@ Public Class HostWindow
                 sheet.Shapes.Select(Function(s) "#" & s.Kind.ToString().ToLowerInvariant() & vbTab & s.Name & vbTab &
                                         If(s.Kind = Excel.ShapeKind.TextBox, s.TextFrame2.TextRange.Text, s.Caption))).ToList()
             If Not sheet.Visible Then lines.Add("#hidden")
-            Dim corner = Excel.Worksheet.ParseCell(sheet.UsedRange.Address().Replace("$", "").Split(":"c).Last())
+            Dim corner = LastUsedCell(sheet)
             For r = 1 To corner.Item1
                 lines.Add(String.Join(vbTab, Enumerable.Range(1, corner.Item2).Select(
                     Function(c) Convert.ToString(sheet.Range(Excel.Worksheet.ColumnName(c) & r).Formula, CultureInfo.InvariantCulture))))

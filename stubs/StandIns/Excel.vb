@@ -9,7 +9,6 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Enum XlDirection
         xlUp = -4162
-        xlDown = -4121
     End Enum
 
     Public Class _Application
