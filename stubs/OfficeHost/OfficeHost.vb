@@ -27,6 +27,9 @@ Public Class HostWindow
     <STAThread>
     Shared Sub Main(ByVal args As String())
         Application.EnableVisualStyles()
+        ' An error in a form the add-in opened is shown as a ribbon command's is, and the host goes on.
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.CatchException)
+        AddHandler Application.ThreadException, Sub(sender, e) MsgBox(e.Exception.Message, MsgBoxStyle.Critical, "Office host")
         Dim api = Array.IndexOf(args, "--api")
         If api >= 0 Then garridor.My.MySettings.Default.redirecthost = args(api + 1)
         Application.Run(New HostWindow(args(0), IO.Path.GetFullPath(args(1))))
@@ -72,8 +75,8 @@ Public Class HostWindow
         For Each ribbonTab In addin.GetContainer().Components.OfType(Of ADXRibbonTab)()
             bar.Controls.Add(New Label With {.Text = ribbonTab.Caption, .AutoSize = True, .Font = New Font(Font, FontStyle.Bold)})
             For Each group In ribbonTab.Controls.OfType(Of ADXRibbonGroup)()
-                Dim box As New GroupBox With {.Text = group.Caption, .AutoSize = True}
-                Dim row As New FlowLayoutPanel With {.AutoSize = True, .Dock = DockStyle.Fill}
+                Dim box As New GroupBox With {.Text = group.Caption, .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
+                Dim row As New FlowLayoutPanel With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .Location = box.DisplayRectangle.Location}
                 For Each control In group.Controls.Where(Function(c) c.Visible)
                     Dim button = TryCast(control, ADXRibbonButton)
                     Dim dropDown = TryCast(control, ADXRibbonDropDown)
@@ -171,8 +174,11 @@ Public Class HostWindow
         excelApp.Editing = False
         Dim cell = grid(e.ColumnIndex, e.RowIndex)
         CType(excelApp.ActiveSheet, Excel.Worksheet).Range(Address(cell)).Formula = Parse(CStr(cell.Value))
-        ShowDocument()
-        Save()
+        ' The grid is rebuilt once it has moved on to the next cell (Enter), not while it moves.
+        BeginInvoke(New Action(Sub()
+                                   ShowDocument()
+                                   Save()
+                               End Sub))
     End Sub
 
     Private Sub SelectParagraphs(ByVal sender As Object, ByVal e As EventArgs)
