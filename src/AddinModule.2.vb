@@ -159,6 +159,7 @@ Partial Public Class AddinModule
                         ElseIf My.Settings.Engine = "MyMemory" Then
                             If fromLang = "-1" Or fromLang = "0" Then
                                 MsgBox("MyMemory requires a valid From Language, please select one from the menu and try again.")
+                                WordApp.StatusBar = "Ready"
                                 Exit Sub
                             Else
                                 Try
@@ -256,6 +257,7 @@ Partial Public Class AddinModule
                         ElseIf My.Settings.Engine = "MyMemory" Then
                             If fromlang = "-1" Or fromlang = "0" Then
                                 MsgBox("MyMemory requires a valid From Language, please select one from the menu and try again.")
+                                ExcelApp.StatusBar = "Ready"
                                 Exit Sub
                             Else
                                 Try
@@ -282,6 +284,7 @@ Partial Public Class AddinModule
     End Sub
 
     Public Shared Function TranslatedText(ByVal texttotranslate As String) As String
+        Dim original As String = texttotranslate
         Try
             Dim strTarget As String
 
@@ -297,7 +300,7 @@ Partial Public Class AddinModule
             texttotranslate = Replace(texttotranslate, Chr(11), " ")
             ' "&" and "%" are swapped for placeholders before the text is sent; imprison turns "#
             ' # # #" back into "&" and "*****" into "%".
-            texttotranslate = Replace(texttotranslate, "&", "#"&"#"&"#"&"#")
+            texttotranslate = Replace(texttotranslate, "&", "# # # #")
             texttotranslate = Replace(texttotranslate, "%", "*"&"*"&"*"&"*"&"*")
             apikey = My.Settings.apikey
             ' This function is Shared, so ribbon selections are read through CurrentInstance.
@@ -308,31 +311,27 @@ Partial Public Class AddinModule
             strSource = XLLModule1.XLLContainer.toLanguageCode(selectionlangcode)
             text = XLLModule1.XLLContainer.fromLanguageCode(CInt(fromlang))
             If My.Settings.Engine = "Google" Then
-                ' Only "0" counts as no source language here; -1 takes the TranslateWithSource
-                ' path, unlike the Bing branch.
-                If fromlang = "0" Then
+                If fromlang = "0" Or fromlang = "-1" Then
                     strTarget = XLLModule1.XLLContainer.Translate(texttotranslate, strSource, "")
                 Else
                     strTarget = XLLModule1.XLLContainer.TranslateWithSource(texttotranslate, text, strSource)
                 End If
             ElseIf My.Settings.Engine = "Bing" Then
                 If My.Settings.Engine = "Bing" And (fromlang = "-1" Or fromlang = "0") Then
-                    strTarget = XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, "")
+                    strTarget = imprison(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, ""))
                 Else
-                    strTarget = XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, text)
+                    strTarget = imprison(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, text))
                 End If
-
+            ElseIf My.Settings.Engine = "MyMemory" Then
+                strTarget = XLLModule1.XLLContainer.TranslateWithMyMemory(texttotranslate, strSource, text)
             End If
-            ' For any engine other than Google or Bing, including MyMemory, strTarget is never set
-            ' and Nothing is returned.
             Return strTarget
 
 
         Catch ex As Exception
 
-            ' On failure the text comes back with the substitutions above already applied, not as
-            ' the caller passed it.
-            Return texttotranslate
+            ' On failure the text comes back as the caller passed it.
+            Return original
         End Try
     End Function
 

@@ -95,6 +95,21 @@ Public Class TranslateTests
         Assert.Equal({"Bonjour", "chat"}, {sheet.Shapes(1).Caption, sheet.Shapes(2).Caption})
     End Sub
 
+    <Theory>
+    <InlineData("Google", "key", "chat & maison")>
+    <InlineData("Bing", "key", "chat & maison")>
+    <InlineData("MyMemory", "key", "chat & house")>
+    <InlineData("Google", "", "cat & house")>
+    Public Sub ShapeTextKeepsItsAmpersandWithEachEngineAndWhenTranslationFails(ByVal engine As String, ByVal key As String, ByVal expected As String)
+        Configure(engine, key:=key)
+        Dim app = NewExcel("hello")
+        Dim sheet As Excel.Worksheet = app.Sheets("Data")
+        sheet.Shapes.Add(New Excel.Shape With {.Name = "Box", .Kind = Excel.ShapeKind.TextBox})
+        sheet.Shapes(0).TextFrame2.TextRange.Text = "cat & house"
+        Load(app, ADXOfficeHostApp.ohaExcel).TranslateShapes(sheet.Name)
+        Assert.Equal(expected, sheet.Shapes(0).TextFrame2.TextRange.Text)
+    End Sub
+
     <Fact>
     Public Sub FullWorkbookStepsGoOverEverySheetAndDropTheOldLog()
         Configure("Bing")
