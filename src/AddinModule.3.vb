@@ -304,11 +304,11 @@ Partial Public Class AddinModule
                     ExcelApp.ScreenUpdating = True
                     ExcelApp.ActiveWorkbook.Sheets(sheet.name).select()
                     ExcelApp.ActiveWorkbook.ActiveSheet.Range("A1").select()
-                End If
 
-                ExcelApp.ActiveSheet.UsedRange.Select()
-                ' Now let us translate the selection
-                TranslateSelection()
+                    ExcelApp.ActiveSheet.UsedRange.Select()
+                    ' Now let us translate the selection
+                    TranslateSelection()
+                End If
 
             Next sheet
 

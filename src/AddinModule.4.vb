@@ -100,7 +100,7 @@ Partial Public Class AddinModule
         Try
             Dim returnstringslist =
                 XLLModule1.XLLContainer.getURLString(
-                    "http://norririaapi.example/norriria/api/v2.1/staticappsettings/?t=" &
+                    "https://norririaapi.example/norriria/api/v2.1/staticappsettings/?t=" &
                     DateTime.Now.ToLocalTime)
 
             publicvars.mainurlforapisetting = returnstringslist.Split(New Char() {"+"})(1)
@@ -120,6 +120,8 @@ Partial Public Class AddinModule
 
 
                 Dim returnstringlist = reader.ReadToEnd()
+                reader.Close()
+                req.Dispose()
 
 
                 publicvars.mainurlforapisetting = returnstringlist
@@ -269,7 +271,7 @@ Partial Public Class AddinModule
         Query = Replace(Query, "/", "norriRia")
         Query = Replace(Query, "#", "`")
 
-        response_from_db = XLLModule1.XLLContainer.WebClientAlternative_string(main_url & "RunDBReturnValue/" & Query, True)
+        response_from_db = XLLModule1.XLLContainer.WebClientAlternative_string(main_url & "RunDBReturnValue/" & Uri.EscapeDataString(Query), True)
 
         RunDBReturnValue = response_from_db
 

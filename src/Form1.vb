@@ -138,7 +138,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
-            MsgBox(ex.InnerException.Message)
+            MsgBox(If(ex.InnerException, ex).Message)
             MsgBox("Hmm. Something does not look right. Could not make a successful connection. Are you sure you have the correct API?")
         End Try
     End Sub
