@@ -277,7 +277,7 @@ Partial Public Class AddinModule
 
     End Function
 
-    Private Sub AdxRibbonButton1_OnClick_1(sender As Object, control As AddinExpress.MSO.IRibbonControl, pressed As Boolean) _
+    Private Sub AdxRibbonButton1_OnClick(sender As Object, control As AddinExpress.MSO.IRibbonControl, pressed As Boolean) _
         Handles AdxRibbonButton1.OnClick
 
         Dim frm As New apply_license

@@ -58,7 +58,7 @@ Partial Public Class AddinModule
         End Get
     End Property
 
-    Private Sub AdxRibbonButton1_OnClick(ByVal sender As System.Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As System.Boolean) Handles btTranslateSelection.OnClick
+    Private Sub btTranslateSelection_OnClick(ByVal sender As System.Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As System.Boolean) Handles btTranslateSelection.OnClick
         If AddinModule.CurrentInstance.LicenseType < 1 Then
             MsgBox("Limited or Invalid License, click on License Information in Settings Menu", vbInformation, "Alnovia")
             Exit Sub
@@ -298,8 +298,8 @@ Partial Public Class AddinModule
 
             ' Chr(11) becomes a space.
             texttotranslate = Replace(texttotranslate, Chr(11), " ")
-            ' "&" and "%" are swapped for placeholders before the text is sent; imprison turns "#
-            ' # # #" back into "&" and "*****" into "%".
+            ' "&" and "%" are swapped for placeholders before the text is sent; UnescapeTranslation
+            ' turns "# # # #" back into "&" and "*****" into "%".
             texttotranslate = Replace(texttotranslate, "&", "# # # #")
             texttotranslate = Replace(texttotranslate, "%", "*"&"*"&"*"&"*"&"*")
             apikey = My.Settings.apikey
@@ -318,9 +318,9 @@ Partial Public Class AddinModule
                 End If
             ElseIf My.Settings.Engine = "Bing" Then
                 If My.Settings.Engine = "Bing" And (fromlang = "-1" Or fromlang = "0") Then
-                    strTarget = imprison(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, ""))
+                    strTarget = UnescapeTranslation(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, ""))
                 Else
-                    strTarget = imprison(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, text))
+                    strTarget = UnescapeTranslation(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, text))
                 End If
             ElseIf My.Settings.Engine = "MyMemory" Then
                 strTarget = XLLModule1.XLLContainer.TranslateWithMyMemory(texttotranslate, strSource, text)
@@ -392,7 +392,7 @@ Partial Public Class AddinModule
         Return http.ResponseText
     End Function
 
-    Public Shared Function imprison(ByVal jsonText As String) As String
+    Public Shared Function UnescapeTranslation(ByVal jsonText As String) As String
         Dim workingText As String
         Dim entityStart As Integer
         Dim entityEnd As Integer
@@ -434,13 +434,13 @@ Partial Public Class AddinModule
             entityStart = InStr(workingText, MARK_SUBSTITUTE)
         End While
 
-        imprison = Replace(workingText, "&#39;", "'")
-        imprison = Replace(imprison, "&quot;", """")
+        UnescapeTranslation = Replace(workingText, "&#39;", "'")
+        UnescapeTranslation = Replace(UnescapeTranslation, "&quot;", """")
         ' Guillemets become plain double quotes.
-        imprison = Replace(imprison, "«", """")
-        imprison = Replace(imprison, "»", """")
-        imprison = Replace(imprison, "# # # #", "&")
-        imprison = Replace(imprison, "*****", "%")
+        UnescapeTranslation = Replace(UnescapeTranslation, "«", """")
+        UnescapeTranslation = Replace(UnescapeTranslation, "»", """")
+        UnescapeTranslation = Replace(UnescapeTranslation, "# # # #", "&")
+        UnescapeTranslation = Replace(UnescapeTranslation, "*****", "%")
 
     End Function
 

@@ -55,7 +55,7 @@ Public Class XLLModule1
             Dim reply As String = AddinModule.callWebService(url)
             Dim found As Match = Regex.Match(reply, """translatedText"":\s*""((?:[^""\\]|\\.)*)""")
             If Not found.Success Then Throw New Exception("Google Translate gave no translation: " & reply)
-            Return AddinModule.imprison(found.Groups(1).Value)
+            Return AddinModule.UnescapeTranslation(found.Groups(1).Value)
         End Function
 
         Public Shared Function TranslateWithSource(ByVal text As String, ByVal fromLang As String, ByVal toLang As String) As String
@@ -68,7 +68,7 @@ Public Class XLLModule1
             If JsonValueAfter(reply, AddinModule.MARK_RESPONSE_STATUS) <> "200" Then
                 Throw New Exception(JsonValueAfter(reply, AddinModule.MARK_RESPONSE_DETAILS))
             End If
-            Return AddinModule.imprison(JsonValueAfter(reply, AddinModule.MARK_TRANLATED_TEXT))
+            Return AddinModule.UnescapeTranslation(JsonValueAfter(reply, AddinModule.MARK_TRANLATED_TEXT))
         End Function
 
         ''' <summary>Microsoft Translator, authenticated with the BingClientID setting.</summary>

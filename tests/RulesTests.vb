@@ -5,7 +5,7 @@ Public Class RulesTests
 
     <Fact>
     Public Sub ImprisonDecodesEscapesAndThePlaceholders()
-        Assert.Equal("it's ""a"" & 5% ""b""", AddinModule.imprison("it\u0026#39;s &quot;a&quot; # # # # 5***** «b»"))
+        Assert.Equal("it's ""a"" & 5% ""b""", AddinModule.UnescapeTranslation("it\u0026#39;s &quot;a&quot; # # # # 5***** «b»"))
     End Sub
 
     <Fact>
