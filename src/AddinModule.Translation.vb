@@ -110,7 +110,7 @@ Partial Public Class AddinModule
     Public Sub TranslateSelectionWord()
         Dim testtext() As String = {"hello"}
         Dim strTarget As String
-        Dim tempString As String
+        Dim fromLangCode As String
         Dim toLang, fromLang As String
         Dim selectionlangcode As Integer
         WordApp.StatusBar = "Now starting translating the selection."
@@ -136,7 +136,7 @@ Partial Public Class AddinModule
                     ' source, while MyMemory refuses.
                     fromLang = AdxRibbonDropDown1.SelectedItemIndex
                     toLang = XLLModule1.XLLContainer.toLanguageCode(selectionlangcode)
-                    tempString = XLLModule1.XLLContainer.fromLanguageCode(CInt(fromLang))
+                    fromLangCode = XLLModule1.XLLContainer.fromLanguageCode(CInt(fromLang))
                     If selectionlangcode = 0 Then
                         MsgBox("Target language must be selected")
                         WordApp.StatusBar = "Ready"
@@ -148,13 +148,13 @@ Partial Public Class AddinModule
                             If fromLang = "0" Or fromLang = "-1" Then
                                 ips.Range.Text = (XLLModule1.XLLContainer.Translate(temp, toLang, ""))
                             Else
-                                ips.Range.Text = (XLLModule1.XLLContainer.Translate(temp, toLang, tempString))
+                                ips.Range.Text = (XLLModule1.XLLContainer.Translate(temp, toLang, fromLangCode))
                             End If
                         ElseIf My.Settings.Engine = "Bing" Then
                             If My.Settings.Engine = "Bing" And (fromLang = "-1" Or fromLang = "0") Then
                                 ips.range.text = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, ""))
                             Else
-                                ips.Range.Text = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, tempString))
+                                ips.Range.Text = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, fromLangCode))
                             End If
                         ElseIf My.Settings.Engine = "MyMemory" Then
                             If fromLang = "-1" Or fromLang = "0" Then
@@ -163,7 +163,7 @@ Partial Public Class AddinModule
                                 Exit Sub
                             Else
                                 Try
-                                    ips.Range.Text = XLLModule1.XLLContainer.TranslateWithMyMemory(temp, toLang, tempString)
+                                    ips.Range.Text = XLLModule1.XLLContainer.TranslateWithMyMemory(temp, toLang, fromLangCode)
                                 Catch ex As Exception
                                     ' A MyMemory failure writes the original text back and the
                                     ' loop goes on.
@@ -186,13 +186,13 @@ Partial Public Class AddinModule
 
 
         Dim datasamp As String
-        Dim index As Integer
+        Dim total As Integer
         Dim rngValues As Object
-        index = 1
+        total = 1
         Dim n As Integer
         n = 0
         ' Total of valid cells, used only for the progress text.
-        index = XLLModule1.XLLContainer.NumberofValidCandiates(ExcelApp.Selection)
+        total = XLLModule1.XLLContainer.NumberofValidCandiates(ExcelApp.Selection)
         Try
             ExcelApp.DisplayStatusBar = True
         Catch ex As Exception
@@ -205,7 +205,7 @@ Partial Public Class AddinModule
             If Not XLLModule1.XLLContainer.ValidTranslateCandidate(cellTarget) Then Continue For
             n = n + 1
 
-            ExcelApp.StatusBar = "Translating " & n & " of total " & index
+            ExcelApp.StatusBar = "Translating " & n & " of total " & total
 
             datasamp = cellTarget.Value
             Try
@@ -213,8 +213,8 @@ Partial Public Class AddinModule
             End Try
 
             Dim strTarget As String
-            Dim tempstring As String
-            Dim strSource As String
+            Dim fromLangCode As String
+            Dim toLang As String
             Dim apikey As String
             Dim selectionlangcode As Integer
             Dim temp As String
@@ -232,8 +232,8 @@ Partial Public Class AddinModule
                     selectionlangcode = AdxRibbonDropDown2.SelectedItemIndex + 1
                     fromlang = AdxRibbonDropDown1.SelectedItemIndex
 
-                    strSource = XLLModule1.XLLContainer.toLanguageCode(selectionlangcode)
-                    tempstring = XLLModule1.XLLContainer.fromLanguageCode(CInt(fromlang))
+                    toLang = XLLModule1.XLLContainer.toLanguageCode(selectionlangcode)
+                    fromLangCode = XLLModule1.XLLContainer.fromLanguageCode(CInt(fromlang))
 
                     If selectionlangcode = 0 Then
                         MsgBox("Target language must be selected")
@@ -244,15 +244,15 @@ Partial Public Class AddinModule
 
                         If My.Settings.Engine = "Google" Then
                             If fromlang = "0" Or fromlang = "-1" Then
-                                cellTarget.Value = (XLLModule1.XLLContainer.Translate(temp, strSource, ""))
+                                cellTarget.Value = (XLLModule1.XLLContainer.Translate(temp, toLang, ""))
                             Else
-                                cellTarget.Value = (XLLModule1.XLLContainer.Translate(temp, strSource, tempstring))
+                                cellTarget.Value = (XLLModule1.XLLContainer.Translate(temp, toLang, fromLangCode))
                             End If
                         ElseIf My.Settings.Engine = "Bing" Then
                             If My.Settings.Engine = "Bing" And (fromlang = "-1" Or fromlang = "0") Then
-                                cellTarget.Value = (XLLModule1.XLLContainer.TranslateWithBing(temp, strSource, ""))
+                                cellTarget.Value = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, ""))
                             Else
-                                cellTarget.Value = (XLLModule1.XLLContainer.TranslateWithBing(temp, strSource, tempstring))
+                                cellTarget.Value = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, fromLangCode))
                             End If
                         ElseIf My.Settings.Engine = "MyMemory" Then
                             If fromlang = "-1" Or fromlang = "0" Then
@@ -261,7 +261,7 @@ Partial Public Class AddinModule
                                 Exit Sub
                             Else
                                 Try
-                                    cellTarget.Value = XLLModule1.XLLContainer.TranslateWithMyMemory(temp, strSource, tempstring)
+                                    cellTarget.Value = XLLModule1.XLLContainer.TranslateWithMyMemory(temp, toLang, fromLangCode)
                                 Catch ex As Exception
                                     cellTarget.Value = temp
                                 End Try
@@ -288,13 +288,13 @@ Partial Public Class AddinModule
         Try
             Dim strTarget As String
 
-            Dim strSource As String
+            Dim toLang As String
             Dim apikey As String
             Dim selectionlangcode As Integer
             Dim testtext() As String = {"hello"}
             Dim temp As String
             Dim fromlang As String
-            Dim text As String
+            Dim fromLangCode As String
 
             ' Chr(11) becomes a space.
             texttotranslate = Replace(texttotranslate, Chr(11), " ")
@@ -308,22 +308,22 @@ Partial Public Class AddinModule
 
 
             fromlang = CurrentInstance.AdxRibbonDropDown1.SelectedItemIndex
-            strSource = XLLModule1.XLLContainer.toLanguageCode(selectionlangcode)
-            text = XLLModule1.XLLContainer.fromLanguageCode(CInt(fromlang))
+            toLang = XLLModule1.XLLContainer.toLanguageCode(selectionlangcode)
+            fromLangCode = XLLModule1.XLLContainer.fromLanguageCode(CInt(fromlang))
             If My.Settings.Engine = "Google" Then
                 If fromlang = "0" Or fromlang = "-1" Then
-                    strTarget = XLLModule1.XLLContainer.Translate(texttotranslate, strSource, "")
+                    strTarget = XLLModule1.XLLContainer.Translate(texttotranslate, toLang, "")
                 Else
-                    strTarget = XLLModule1.XLLContainer.TranslateWithSource(texttotranslate, text, strSource)
+                    strTarget = XLLModule1.XLLContainer.TranslateWithSource(texttotranslate, fromLangCode, toLang)
                 End If
             ElseIf My.Settings.Engine = "Bing" Then
                 If My.Settings.Engine = "Bing" And (fromlang = "-1" Or fromlang = "0") Then
-                    strTarget = UnescapeTranslation(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, ""))
+                    strTarget = UnescapeTranslation(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, toLang, ""))
                 Else
-                    strTarget = UnescapeTranslation(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, strSource, text))
+                    strTarget = UnescapeTranslation(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, toLang, fromLangCode))
                 End If
             ElseIf My.Settings.Engine = "MyMemory" Then
-                strTarget = XLLModule1.XLLContainer.TranslateWithMyMemory(texttotranslate, strSource, text)
+                strTarget = XLLModule1.XLLContainer.TranslateWithMyMemory(texttotranslate, toLang, fromLangCode)
             End If
             Return strTarget
 
