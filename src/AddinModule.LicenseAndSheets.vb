@@ -296,7 +296,7 @@ Partial Public Class AddinModule
                 Exit Sub
 
             End If
-            Excel_helpers.IfSheetExsistThenDelete("garridor_log")
+            Excel_helpers.IfSheetExistsThenDelete("garridor_log")
             For Each sheet In ExcelApp.ActiveWorkbook.Sheets
                 If sheet.Visible = True Then
                     ExcelApp.ActiveWorkbook.Sheets(sheet.name).select()

@@ -192,7 +192,7 @@ Partial Public Class AddinModule
         Dim n As Integer
         n = 0
         ' Total of valid cells, used only for the progress text.
-        total = XLLModule1.XLLContainer.NumberofValidCandiates(ExcelApp.Selection)
+        total = XLLModule1.XLLContainer.NumberOfValidCandidates(ExcelApp.Selection)
         Try
             ExcelApp.DisplayStatusBar = True
         Catch ex As Exception

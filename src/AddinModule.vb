@@ -12,12 +12,11 @@ Partial Public Class AddinModule
     ''' The value is {"translatedText":" with the opening quote of the JSON string value included.
     ''' The first character after a match is therefore the first character of the translated text.
     ''' It also includes the opening brace, so it only matches where translatedText is the first key
-    ''' of an object. Reordered or spaced-out JSON will not match. The misspelling in the name is
-    ''' part of the identifier, and every reference must use it as written.
+    ''' of an object. Reordered or spaced-out JSON will not match.
     ''' </summary>
-    Friend Const MARK_TRANLATED_TEXT As String = "{""translatedText"":"""
+    Friend Const MARK_TRANSLATED_TEXT As String = "{""translatedText"":"""
     ''' <summary>
-    ''' Unlike MARK_TRANLATED_TEXT, this marker ends at the colon with no opening quote. Text after
+    ''' Unlike MARK_TRANSLATED_TEXT, this marker ends at the colon with no opening quote. Text after
     ''' a match starts at the raw JSON value, whatever its type. Any space the response puts after
     ''' the colon makes the match fail.
     ''' </summary>

@@ -39,7 +39,7 @@ Module Excel_helpers
 
     End Function
     'Function Check if sheet name exist: if yes delete the sheet, if not do nothing.
-    Sub IfSheetExsistThenDelete(ByVal sheetname As String)
+    Sub IfSheetExistsThenDelete(ByVal sheetname As String)
 
         For Each sh In (AddinModule.CurrentInstance.ExcelApp.ActiveWorkbook).Sheets
             If sh.Name = sheetname Then

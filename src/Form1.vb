@@ -147,10 +147,10 @@ Public Class Form1
     ''' Returns True only when the service translates "hello" into French as exactly "Bonjour".
     ''' </summary>
     Private Function testConnectiongoogle(ByVal mykey As String) As Boolean
-        Dim myqy As String
-        myqy = "https://www.googleapis.com/language/translate/v2?key=" & mykey & "&target=fr&q=hello"
+        Dim url As String
+        url = "https://www.googleapis.com/language/translate/v2?key=" & mykey & "&target=fr&q=hello"
         Dim s As String
-        s = AddinModule.callWebService(myqy)
+        s = AddinModule.callWebService(url)
         Dim re = New Regex("translatedText?.+")
         Dim mycol = re.Match(s)
         ' Only the text between the first and second colon is kept. If nothing matched there is no

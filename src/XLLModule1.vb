@@ -68,7 +68,7 @@ Public Class XLLModule1
             If JsonValueAfter(reply, AddinModule.MARK_RESPONSE_STATUS) <> "200" Then
                 Throw New Exception(JsonValueAfter(reply, AddinModule.MARK_RESPONSE_DETAILS))
             End If
-            Return AddinModule.UnescapeTranslation(JsonValueAfter(reply, AddinModule.MARK_TRANLATED_TEXT))
+            Return AddinModule.UnescapeTranslation(JsonValueAfter(reply, AddinModule.MARK_TRANSLATED_TEXT))
         End Function
 
         ''' <summary>Microsoft Translator, authenticated with the BingClientID setting.</summary>
@@ -92,7 +92,7 @@ Public Class XLLModule1
             Return Not cell.HasFormula OrElse My.Settings.formulacells
         End Function
 
-        Public Shared Function NumberofValidCandiates(ByVal cells As Object) As Integer
+        Public Shared Function NumberOfValidCandidates(ByVal cells As Object) As Integer
             Dim count As Integer = 0
             For Each cell In cells
                 If ValidTranslateCandidate(cell) Then count = count + 1

@@ -121,7 +121,7 @@ Public Class TranslateTests
         app.ActiveWorkbook.Sheets.Add().Name = "garridor_log"
         Dim addin = Load(app, ADXOfficeHostApp.ohaExcel)
 
-        Excel_helpers.IfSheetExsistThenDelete("garridor_log")
+        Excel_helpers.IfSheetExistsThenDelete("garridor_log")
         addin.TranslateShapes("")
         addin.TranslateComments()
         Assert.False(Excel_helpers.SheetExists("garridor_log"))
