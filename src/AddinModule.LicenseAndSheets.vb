@@ -203,7 +203,7 @@ Partial Public Class AddinModule
 
     Private Sub AdxRibbonButton4_OnClick(ByVal sender As Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As Boolean) Handles AdxRibbonButton4.OnClick
 
-        Dim f1 As New Form1
+        Dim f1 As New SettingsForm
         f1.Show()
     End Sub
 

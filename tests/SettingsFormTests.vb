@@ -3,9 +3,9 @@ Imports AddinExpress.MSO
 ''' <summary>The Settings form, as the ribbon's Settings button opens it.</summary>
 Public Class SettingsFormTests
 
-    Private Function OpenSettings() As Form1
+    Private Function OpenSettings() As SettingsForm
         Load(NewExcel("hello"), ADXOfficeHostApp.ohaExcel).AdxRibbonButton4.Click()
-        Return Application.OpenForms.OfType(Of Form1)().Last()
+        Return Application.OpenForms.OfType(Of SettingsForm)().Last()
     End Function
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports System.Text.RegularExpressions
-Public Class Form1
+Public Class SettingsForm
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub SettingsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             txtGoogleID.Text = My.Settings.apikey
             txtBingClientID.Text = My.Settings.BingClientID
