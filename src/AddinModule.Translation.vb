@@ -108,8 +108,6 @@ Partial Public Class AddinModule
     End Function
 
     Public Sub TranslateSelectionWord()
-        Dim testtext() As String = {"hello"}
-        Dim strTarget As String
         Dim fromLangCode As String
         Dim toLang, fromLang As String
         Dim selectionlangcode As Integer
@@ -117,18 +115,15 @@ Partial Public Class AddinModule
         Dim ips As Object = WordApp.Selection.Paragraphs.First
         Dim counts = WordApp.Selection.Paragraphs.Count
         Dim temp As String
-        Dim apikey As String
         Dim index As Integer = 1
         While Not ips Is Nothing And index <= counts
             temp = ips.Range.Text
             Select Case temp
                 ' A value of exactly one space ends the whole run, not only this paragraph.
                 Case Is = " "
-                    strTarget = " "
                     WordApp.StatusBar = "Ready"
                     Exit Sub
                 Case Else
-                    apikey = My.Settings.apikey
                     ' SelectedItemIndex is -1 when nothing is chosen, which becomes 0 and is
                     ' rejected below; the first item becomes 1.
                     selectionlangcode = AdxRibbonDropDown2.SelectedItemIndex + 1
@@ -151,7 +146,7 @@ Partial Public Class AddinModule
                                 ips.Range.Text = (XLLModule1.XLLContainer.Translate(temp, toLang, fromLangCode))
                             End If
                         ElseIf My.Settings.Engine = "Bing" Then
-                            If My.Settings.Engine = "Bing" And (fromLang = "-1" Or fromLang = "0") Then
+                            If fromLang = "-1" Or fromLang = "0" Then
                                 ips.range.text = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, ""))
                             Else
                                 ips.Range.Text = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, fromLangCode))
@@ -182,13 +177,9 @@ Partial Public Class AddinModule
         WordApp.StatusBar = "Ready"
     End Sub
     Public Sub TranslateSelection()
-        Dim testtext() As String = {"hello"}
 
 
-        Dim datasamp As String
         Dim total As Integer
-        Dim rngValues As Object
-        total = 1
         Dim n As Integer
         n = 0
         ' Total of valid cells, used only for the progress text.
@@ -207,28 +198,20 @@ Partial Public Class AddinModule
 
             ExcelApp.StatusBar = "Translating " & n & " of total " & total
 
-            datasamp = cellTarget.Value
-            Try
-            Catch ex As Exception
-            End Try
 
-            Dim strTarget As String
             Dim fromLangCode As String
             Dim toLang As String
-            Dim apikey As String
             Dim selectionlangcode As Integer
             Dim temp As String
             Dim fromlang As String
-            temp = datasamp
+            temp = cellTarget.Value
 
             Select Case temp
                 ' A value of exactly one space ends the whole run, not only this cell.
                 Case Is = " "
-                    strTarget = " "
                     ExcelApp.StatusBar = "Ready"
                     Exit Sub
                 Case Else
-                    apikey = My.Settings.apikey
                     selectionlangcode = AdxRibbonDropDown2.SelectedItemIndex + 1
                     fromlang = AdxRibbonDropDown1.SelectedItemIndex
 
@@ -249,7 +232,7 @@ Partial Public Class AddinModule
                                 cellTarget.Value = (XLLModule1.XLLContainer.Translate(temp, toLang, fromLangCode))
                             End If
                         ElseIf My.Settings.Engine = "Bing" Then
-                            If My.Settings.Engine = "Bing" And (fromlang = "-1" Or fromlang = "0") Then
+                            If fromlang = "-1" Or fromlang = "0" Then
                                 cellTarget.Value = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, ""))
                             Else
                                 cellTarget.Value = (XLLModule1.XLLContainer.TranslateWithBing(temp, toLang, fromLangCode))
@@ -289,20 +272,16 @@ Partial Public Class AddinModule
             Dim strTarget As String
 
             Dim toLang As String
-            Dim apikey As String
             Dim selectionlangcode As Integer
-            Dim testtext() As String = {"hello"}
-            Dim temp As String
             Dim fromlang As String
             Dim fromLangCode As String
 
-            ' Chr(11) becomes a space.
-            texttotranslate = Replace(texttotranslate, Chr(11), " ")
+            ' A vertical tab becomes a space.
+            texttotranslate = Replace(texttotranslate, vbVerticalTab, " ")
             ' "&" and "%" are swapped for placeholders before the text is sent; UnescapeTranslation
             ' turns "# # # #" back into "&" and "*****" into "%".
             texttotranslate = Replace(texttotranslate, "&", "# # # #")
             texttotranslate = Replace(texttotranslate, "%", "*"&"*"&"*"&"*"&"*")
-            apikey = My.Settings.apikey
             ' This function is Shared, so ribbon selections are read through CurrentInstance.
             selectionlangcode = CurrentInstance.AdxRibbonDropDown2.SelectedItemIndex + 1
 
@@ -317,7 +296,7 @@ Partial Public Class AddinModule
                     strTarget = XLLModule1.XLLContainer.TranslateWithSource(texttotranslate, fromLangCode, toLang)
                 End If
             ElseIf My.Settings.Engine = "Bing" Then
-                If My.Settings.Engine = "Bing" And (fromlang = "-1" Or fromlang = "0") Then
+                If fromlang = "-1" Or fromlang = "0" Then
                     strTarget = UnescapeTranslation(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, toLang, ""))
                 Else
                     strTarget = UnescapeTranslation(XLLModule1.XLLContainer.TranslateWithBing(texttotranslate, toLang, fromLangCode))
@@ -377,9 +356,6 @@ Partial Public Class AddinModule
             http.setProxy(2, My.Settings.proxydomain & ":" & My.Settings.proxyport, "")
         End If
 
-
-        Dim objXml As Object = CreateObject("Microsoft.XMLDOM")
-        objXml.Async = False
 
         http.Open("GET", Routed(url), False)
 

@@ -148,7 +148,7 @@ Public Class SettingsForm
     ''' </summary>
     Private Function testConnectiongoogle(ByVal mykey As String) As Boolean
         Dim url As String
-        url = "https://www.googleapis.com/language/translate/v2?key=" & mykey & "&target=fr&q=hello"
+        url = AddinModule.GOOGLE_TRANSLATE_URL & "?key=" & mykey & "&target=fr&q=hello"
         Dim s As String
         s = AddinModule.callWebService(url)
         Dim re = New Regex("translatedText?.+")

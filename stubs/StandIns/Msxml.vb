@@ -1,6 +1,5 @@
-' Stand-in for the MSXML objects that the add-in makes with CreateObject, which can't be had here
-' (no COM): ServerXMLHTTP does the real HTTP request with System.Net, and the DOM object only
-' holds Async.
+' Stand-in for the MSXML object that the add-in makes with CreateObject, which can't be had here
+' (no COM): ServerXMLHTTP does the real HTTP request with System.Net.
 Imports System.Net
 
 Namespace Msxml2
@@ -39,11 +38,6 @@ Namespace Msxml2
             response.Close()
             readyState = 4
         End Sub
-    End Class
-
-    <System.Runtime.InteropServices.ProgId("Microsoft.XMLDOM")>
-    Public Class DOMDocument
-        Public Property Async As Boolean = True
     End Class
 
 End Namespace
