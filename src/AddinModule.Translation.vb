@@ -324,7 +324,7 @@ Partial Public Class AddinModule
                 End With
                 ' Sheets.Add makes the new sheet active, so the sheet that was active before is
                 ' selected again.
-                ExcelApp.ActiveWorkbook.Sheets("" & tempname & "").Select()
+                ExcelApp.ActiveWorkbook.Sheets(tempname).Select()
             End If
         Catch ex As Exception
             MsgBox("Could not create the log sheet. May be the workbook is structure protected. Please unprotect the workbook to create logs if you need.")
